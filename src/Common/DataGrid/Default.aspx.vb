@@ -75,10 +75,10 @@ Public Class DefaultVB
     Private Sub DataGrid1_UpdateCommand(ByVal source As System.Object, ByVal e As System.Web.UI.WebControls.DataGridCommandEventArgs)
         ' These IDs must match the controls in the grid's edit template. A missing one yields
         ' Nothing here, and the property reads below then throw.
-        Dim labor As RadNumericTextBox = CType(e.Item.FindControl("workedYears"), RadNumericTextBox)
-        Dim title As RadMaskedTextBox = CType(e.Item.FindControl("titleTextBox"), RadMaskedTextBox)
-        Dim name As RadTextBox = CType(e.Item.FindControl("nameTextBox"), RadTextBox)
-        Dim birthday As RadDateInput = CType(e.Item.FindControl("birthdayPicker"), RadDateInput)
+        Dim labor As Telerik.WebControls.RadNumericTextBox = CType(e.Item.FindControl("workedYears"), Telerik.WebControls.RadNumericTextBox)
+        Dim title As Telerik.WebControls.RadMaskedTextBox = CType(e.Item.FindControl("titleTextBox"), Telerik.WebControls.RadMaskedTextBox)
+        Dim name As Telerik.WebControls.RadTextBox = CType(e.Item.FindControl("nameTextBox"), Telerik.WebControls.RadTextBox)
+        Dim birthday As Telerik.WebControls.RadDateInput = CType(e.Item.FindControl("birthdayPicker"), Telerik.WebControls.RadDateInput)
 
         Dim selectRows() As DataRow = DataSource.Select("ID=" + DataGrid1.DataKeys(e.Item.ItemIndex))
 

@@ -58,20 +58,20 @@ Public Class DefaultVB
 
     End Sub
 
-    Protected Radmaskedtextbox2 As RadMaskedTextBox
-    Protected Radmaskedtextbox3 As RadMaskedTextBox
-    Protected Radmaskedtextbox4 As RadMaskedTextBox
+    Protected Radmaskedtextbox2 As Telerik.WebControls.RadMaskedTextBox
+    Protected Radmaskedtextbox3 As Telerik.WebControls.RadMaskedTextBox
+    Protected Radmaskedtextbox4 As Telerik.WebControls.RadMaskedTextBox
     Protected DataGrid1 As System.Web.UI.WebControls.DataGrid
-    Protected FirstName As RadTextBox
-    Protected BirthDate As RadDateInput
-    Protected SSN As RadMaskedTextBox
-    Protected Radmaskedtextbox300 As RadMaskedTextBox
-    Protected RadTextBox2 As RadTextBox
-    Protected Title As RadMaskedTextBox
-    Protected Radtextbox1 As RadTextBox
-    Protected EmplYears As RadNumericTextBox
-    Protected ZipCode As RadMaskedTextBox
-    Protected Address As RadTextBox
+    Protected FirstName As Telerik.WebControls.RadTextBox
+    Protected BirthDate As Telerik.WebControls.RadDateInput
+    Protected SSN As Telerik.WebControls.RadMaskedTextBox
+    Protected Radmaskedtextbox300 As Telerik.WebControls.RadMaskedTextBox
+    Protected RadTextBox2 As Telerik.WebControls.RadTextBox
+    Protected Title As Telerik.WebControls.RadMaskedTextBox
+    Protected Radtextbox1 As Telerik.WebControls.RadTextBox
+    Protected EmplYears As Telerik.WebControls.RadNumericTextBox
+    Protected ZipCode As Telerik.WebControls.RadMaskedTextBox
+    Protected Address As Telerik.WebControls.RadTextBox
 
     Protected WithEvents Button1 As System.Web.UI.WebControls.Button
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -84,6 +84,6 @@ Public Class DefaultVB
         BindGrid()
     End Sub
 
-    Protected RadMaskedTextBox1 As RadMaskedTextBox
+    Protected RadMaskedTextBox1 As Telerik.WebControls.RadMaskedTextBox
 End Class
 End Namespace

@@ -74,7 +74,7 @@ Public Class DefaultVB
         logger.Text = message
     End Sub
 
-    Protected WithEvents RadMaskedTextBox1 As RadMaskedTextBox
-    Protected WithEvents RadTextBox1 As RadTextBox
+    Protected WithEvents RadMaskedTextBox1 As Telerik.WebControls.RadMaskedTextBox
+    Protected WithEvents RadTextBox1 As Telerik.WebControls.RadTextBox
 End Class
 End Namespace

@@ -102,7 +102,7 @@ Partial Class DefaultVB
         EnumPanel.Visible = (maskPartName = "Enumeration")
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
         RadMaskedTextBox1.MaskParts.Clear()
         Label1.Text = "Mask was reset."
         Label2.Text = "(empty)"
