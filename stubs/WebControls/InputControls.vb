@@ -243,6 +243,7 @@ Namespace Telerik.WebControls
     Public Class RadDateInput
         Inherits InputControl
 
+        <ComponentModel.TypeConverter(GetType(DateMarkupConverter))>
         Public Property SelectedDate() As Nullable(Of DateTime)
             Get
                 Return CType(ViewState("SelectedDate"), Nullable(Of DateTime))
@@ -287,6 +288,20 @@ Namespace Telerik.WebControls
                 SelectedDate = Nothing
             End If
             Return Not old.Equals(SelectedDate)
+        End Function
+    End Class
+
+    ''' <summary>Lets a view set SelectedDate: the page compiler writes the date as New DateTime(ticks).</summary>
+    Friend Class DateMarkupConverter
+        Inherits ComponentModel.DateTimeConverter
+
+        Public Overrides Function CanConvertTo(ByVal context As ComponentModel.ITypeDescriptorContext, ByVal destinationType As Type) As Boolean
+            Return destinationType Is GetType(ComponentModel.Design.Serialization.InstanceDescriptor) OrElse MyBase.CanConvertTo(context, destinationType)
+        End Function
+
+        Public Overrides Function ConvertTo(ByVal context As ComponentModel.ITypeDescriptorContext, ByVal culture As CultureInfo, ByVal value As Object, ByVal destinationType As Type) As Object
+            If destinationType IsNot GetType(ComponentModel.Design.Serialization.InstanceDescriptor) Then Return MyBase.ConvertTo(context, culture, value, destinationType)
+            Return New ComponentModel.Design.Serialization.InstanceDescriptor(GetType(DateTime).GetConstructor({GetType(Long)}), {CDate(value).Ticks})
         End Function
     End Class
 End Namespace
