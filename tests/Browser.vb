@@ -15,6 +15,7 @@ Public Class Browser
 
     Public Sub New(ByVal path As String)
         url = If(Environment.GetEnvironmentVariable("SITE_URL"), "http://127.0.0.1:8080") & path
+        client.DefaultRequestHeaders.UserAgent.ParseAdd("Mozilla/5.0 (X11; Linux x86_64; rv:120.0) Gecko/20100101 Firefox/120.0")
         Html = Read(client.GetAsync(url).Result)
     End Sub
 
