@@ -14,8 +14,12 @@ Namespace Telerik.WebControls
     Public MustInherit Class MaskPart
         Friend Const Prompt As Char = "_"c
 
-        ''' <summary>How many positions the part takes.</summary>
-        Friend MustOverride ReadOnly Property Width() As Integer
+        ''' <summary>How many positions the part takes: one unless the part says otherwise.</summary>
+        Friend Overridable ReadOnly Property Width() As Integer
+            Get
+                Return 1
+            End Get
+        End Property
 
         Friend MustOverride Function ToMask() As String
 
@@ -60,12 +64,6 @@ Namespace Telerik.WebControls
     Public Class DigitMaskPart
         Inherits MaskPart
 
-        Friend Overrides ReadOnly Property Width() As Integer
-            Get
-                Return 1
-            End Get
-        End Property
-
         Friend Overrides Function ToMask() As String
             Return "#"
         End Function
@@ -78,12 +76,6 @@ Namespace Telerik.WebControls
     Public Class UpperMaskPart
         Inherits MaskPart
 
-        Friend Overrides ReadOnly Property Width() As Integer
-            Get
-                Return 1
-            End Get
-        End Property
-
         Friend Overrides Function ToMask() As String
             Return "L"
         End Function
@@ -95,12 +87,6 @@ Namespace Telerik.WebControls
 
     Public Class LowerMaskPart
         Inherits MaskPart
-
-        Friend Overrides ReadOnly Property Width() As Integer
-            Get
-                Return 1
-            End Get
-        End Property
 
         Friend Overrides Function ToMask() As String
             Return "l"
