@@ -10,7 +10,7 @@ Partial Class DefaultVB
         ' Apply the list defaults on the first request. Later changes come through the shared
         ' handler.
         If (Not IsPostBack) Then
-            CultureNumberFormatFormat()
+            ApplyCurrencyFormat()
         End If
     End Sub
 
@@ -39,10 +39,10 @@ Partial Class DefaultVB
     DropDownList5.SelectedIndexChanged, DropDownList4.SelectedIndexChanged, _
     DropDownList3.SelectedIndexChanged, DropDownList2.SelectedIndexChanged, DropDownList1.SelectedIndexChanged, _
     DropDownList7.SelectedIndexChanged
-        CultureNumberFormatFormat()
+        ApplyCurrencyFormat()
     End Sub
 
-    Private Sub CultureNumberFormatFormat()
+    Private Sub ApplyCurrencyFormat()
         ' A new en-US culture each time, so only the currency settings come from the lists. An
         ' instance made with New is writable, so the setters below are allowed.
         Dim culture As New CultureInfo("en-us")
