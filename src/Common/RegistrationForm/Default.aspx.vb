@@ -75,11 +75,10 @@ Public Class DefaultVB
 
     Protected WithEvents Button1 As System.Web.UI.WebControls.Button
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim addRows As DataRowCollection = DataSource.Rows
         ' Values must follow the column order set in DataSource: Title, Full Name, Date Of Birth,
         ' Employment Years, Phone, Social Security, Zip, Address. Radtextbox1 fills Full Name and
         ' Radmaskedtextbox4 fills Phone. Every value is stored as text.
-        addRows.Add(New Object() {Title.Text, Radtextbox1.Text, BirthDate.SelectedDate.ToString(), EmplYears.Text, Radmaskedtextbox4.Text, SSN.Text, ZipCode.Text, Address.Text})
+        DataSource.Rows.Add(New Object() {Title.Text, Radtextbox1.Text, BirthDate.SelectedDate.ToString(), EmplYears.Text, Radmaskedtextbox4.Text, SSN.Text, ZipCode.Text, Address.Text})
         ' Rebinding shows the new row in this response.
         BindGrid()
     End Sub

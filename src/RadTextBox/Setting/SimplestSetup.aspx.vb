@@ -30,12 +30,12 @@ Partial Class DefaultVB
 
     Private Sub RadTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadTextBox1.TextChanged
         ' The typed text is echoed into the page, so it is HTML-encoded first.
-        Label1.Text = "TextChanged (server event): RadTextBox1.Text = " + Me.Server.HtmlEncode(RadTextBox1.Text())
+        Label1.Text = "TextChanged (server event): RadTextBox1.Text = " + Me.Server.HtmlEncode(RadTextBox1.Text)
     End Sub
 
     Private Sub DropDownList1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DropDownList1.SelectedIndexChanged
         ' The value is compared with the enum name "Left". Every other value sets Right.
-        If DropDownList1.SelectedItem.Value = (InputButtonsPosition.Left).ToString() Then
+        If DropDownList1.SelectedItem.Value = InputButtonsPosition.Left.ToString() Then
             RadTextBox1.ButtonsPosition = InputButtonsPosition.Left
         Else
             RadTextBox1.ButtonsPosition = InputButtonsPosition.Right
@@ -43,9 +43,8 @@ Partial Class DefaultVB
     End Sub
 
     Private Sub DropDownList2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DropDownList2.SelectedIndexChanged
-        Dim selValue As String = Me.DropDownList2.SelectedItem.Value
         ' An unlisted value leaves SelectionOnFocus unchanged.
-        Select Case selValue
+        Select Case Me.DropDownList2.SelectedItem.Value
             Case "CaretToEnd"
                 RadTextBox1.SelectionOnFocus = SelectionOnFocus.CaretToEnd
             Case "CaretToBeginning"

@@ -43,9 +43,8 @@ Partial Class DefaultVB
     End Sub
 
     Private Sub DropDownList2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DropDownList2.SelectedIndexChanged
-        Dim value As String = Me.DropDownList2.SelectedItem.Value
         ' Any other value leaves the current type unchanged.
-        Select Case value
+        Select Case Me.DropDownList2.SelectedItem.Value
             Case "Number"
                 Me.RadNumericTextBox1.Type = NumericType.Number
             Case "Percent"

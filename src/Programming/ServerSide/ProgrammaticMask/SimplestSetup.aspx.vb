@@ -86,8 +86,7 @@ Partial Class DefaultVB
     Private Function SelectedPart() As String
 
         ' This needs a selected item, because the indexer throws when SelectedIndex is -1.
-        Dim selected As ListItem = DirectCast(RadioButtonList1.Items(RadioButtonList1.SelectedIndex), ListItem)
-        Return selected.Value
+        Return RadioButtonList1.Items(RadioButtonList1.SelectedIndex).Value
 
     End Function
 
