@@ -75,7 +75,7 @@ Public Class DefaultVB
     Private Sub DataGrid1_UpdateCommand(ByVal source As System.Object, ByVal e As System.Web.UI.WebControls.DataGridCommandEventArgs)
         ' These IDs must match the controls in the grid's edit template. A missing one yields
         ' Nothing here, and the property reads below then throw.
-        Dim labor As Telerik.WebControls.RadNumericTextBox = CType(e.Item.FindControl("workedYears"), Telerik.WebControls.RadNumericTextBox)
+        Dim workedYears As Telerik.WebControls.RadNumericTextBox = CType(e.Item.FindControl("workedYears"), Telerik.WebControls.RadNumericTextBox)
         Dim title As Telerik.WebControls.RadMaskedTextBox = CType(e.Item.FindControl("titleTextBox"), Telerik.WebControls.RadMaskedTextBox)
         Dim name As Telerik.WebControls.RadTextBox = CType(e.Item.FindControl("nameTextBox"), Telerik.WebControls.RadTextBox)
         Dim birthday As Telerik.WebControls.RadDateInput = CType(e.Item.FindControl("birthdayPicker"), Telerik.WebControls.RadDateInput)
@@ -84,7 +84,7 @@ Public Class DefaultVB
 
         ' When no row has the key, nothing is saved and the grid stays in edit mode.
         If Not selectRows Is Nothing And selectRows.Length > 0 Then
-            selectRows(0)("WorkedYears") = labor.Value
+            selectRows(0)("WorkedYears") = workedYears.Value
             ' TextWithLiterals keeps the mask's literal characters, so the stored title matches
             ' its displayed form.
             selectRows(0)("Title") = title.TextWithLiterals
