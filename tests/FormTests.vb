@@ -54,7 +54,7 @@ Public Class FormTests
     Public Sub ValidationChecksEmptyRangeAndPattern()
         Dim page As New Browser("/Common/Validation/Default.aspx")
         page.Post("", "Button1", "Submit")
-        Assert.True(Shows(page, "TextBoxRequiredFieldValidator") AndAlso Shows(page, "NumercTextBoxRequiredFieldValidator") AndAlso Shows(page, "MaskedTextBoxRequiredFieldValidator") AndAlso Shows(page, "PickerRequiredFieldValidator"))
+        Assert.True(Shows(page, "TextBoxRequiredFieldValidator") AndAlso Shows(page, "NumericTextBoxRequiredFieldValidator") AndAlso Shows(page, "MaskedTextBoxRequiredFieldValidator") AndAlso Shows(page, "PickerRequiredFieldValidator"))
         page.Post("", "RadTextBox1", "x", "RadNumericTextBox1", "500", "RadMaskedTextBox1", "555", "RadDateInput1", "1/1/1990", "Button1", "Submit")
         Assert.False(Shows(page, "TextBoxRequiredFieldValidator"))
         Assert.True(Shows(page, "NumericTextBoxRangeValidator") AndAlso Shows(page, "MaskedTextBoxRegularExpressionValidator") AndAlso Shows(page, "DateInputRangeValidator"))

@@ -3,7 +3,7 @@
 Text: <rad:RadTextBox ID="RadTextBox1" runat="server" />
 <asp:RequiredFieldValidator ID="TextBoxRequiredFieldValidator" runat="server" ControlToValidate="RadTextBox1" ErrorMessage="Enter a text." /><br />
 Number from 1 to 100: <rad:RadNumericTextBox ID="RadNumericTextBox1" runat="server" />
-<asp:RequiredFieldValidator ID="NumercTextBoxRequiredFieldValidator" runat="server" ControlToValidate="RadNumericTextBox1" ErrorMessage="Enter a number." />
+<asp:RequiredFieldValidator ID="NumericTextBoxRequiredFieldValidator" runat="server" ControlToValidate="RadNumericTextBox1" ErrorMessage="Enter a number." />
 <asp:RangeValidator ID="NumericTextBoxRangeValidator" runat="server" ControlToValidate="RadNumericTextBox1" Type="Double" MinimumValue="1" MaximumValue="100" ErrorMessage="The number must be from 1 to 100." /><br />
 Phone: <rad:RadMaskedTextBox ID="RadMaskedTextBox1" runat="server" Mask="(###) ###-####" />
 <asp:RequiredFieldValidator ID="MaskedTextBoxRequiredFieldValidator" runat="server" ControlToValidate="RadMaskedTextBox1" ErrorMessage="Enter a phone number." />

@@ -38,7 +38,7 @@ Public Class DefaultVB
         Me.DateInputRangeValidator.EnableClientScript = Me.CheckBox1.Checked
         Me.PickerRequiredFieldValidator.EnableClientScript = Me.CheckBox1.Checked
         Me.TextBoxRequiredFieldValidator.EnableClientScript = Me.CheckBox1.Checked
-        Me.NumercTextBoxRequiredFieldValidator.EnableClientScript = Me.CheckBox1.Checked
+        Me.NumericTextBoxRequiredFieldValidator.EnableClientScript = Me.CheckBox1.Checked
         Me.MaskedTextBoxRegularExpressionValidator.EnableClientScript = Me.CheckBox1.Checked
         Me.NumericTextBoxRangeValidator.EnableClientScript = Me.CheckBox1.Checked
 
@@ -49,7 +49,7 @@ Public Class DefaultVB
     Protected RadTextBox1 As Telerik.WebControls.RadTextBox
     Protected TextBoxRequiredFieldValidator As System.Web.UI.WebControls.RequiredFieldValidator
     Protected RadNumericTextBox1 As Telerik.WebControls.RadNumericTextBox
-    Protected NumercTextBoxRequiredFieldValidator As System.Web.UI.WebControls.RequiredFieldValidator
+    Protected NumericTextBoxRequiredFieldValidator As System.Web.UI.WebControls.RequiredFieldValidator
     Protected MaskedTextBoxRequiredFieldValidator As System.Web.UI.WebControls.RequiredFieldValidator
     Protected MaskedTextBoxRegularExpressionValidator As System.Web.UI.WebControls.RegularExpressionValidator
     Protected RadDateInput1 As Telerik.WebControls.RadDateInput
