@@ -68,8 +68,8 @@ Public Class ServerSideTests
         Assert.Equal("15.12.2026", page.Fields()("picker"))
         page.Post("Dropdownlist2", "Dropdownlist2", "D")
         Assert.Equal("Dienstag, 15. Dezember 2026", page.Fields()("picker"))
-        page.Post("", "picker", "", "but", "Submit")
-        Assert.Matches("id=""t2""[^>]*color:Red;"">Enter a date", page.Html)
+        page.Post("", "picker", "", "SubmitButton", "Submit")
+        Assert.Matches("id=""PickerRequiredFieldValidator""[^>]*color:Red;"">Enter a date", page.Html)
     End Sub
 
     <Fact>

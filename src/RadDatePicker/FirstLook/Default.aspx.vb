@@ -41,13 +41,13 @@ Public Class DefaultVB
     End Sub
 
     Protected picker As Telerik.WebControls.RadDateInput
-    Protected t As System.Web.UI.WebControls.RangeValidator
-    Protected but As System.Web.UI.WebControls.Button
+    Protected PickerRangeValidator As System.Web.UI.WebControls.RangeValidator
+    Protected SubmitButton As System.Web.UI.WebControls.Button
     Protected CheckBox1 As System.Web.UI.WebControls.CheckBox
     Protected CheckBox2 As System.Web.UI.WebControls.CheckBox
     Protected RadioButtonList1 As System.Web.UI.WebControls.RadioButtonList
     Protected WithEvents DropDownList1 As System.Web.UI.WebControls.DropDownList
     Protected WithEvents Dropdownlist2 As System.Web.UI.WebControls.DropDownList
-    Protected t2 As System.Web.UI.WebControls.RequiredFieldValidator
+    Protected PickerRequiredFieldValidator As System.Web.UI.WebControls.RequiredFieldValidator
 End Class
 End Namespace
